@@ -15,7 +15,7 @@ Public Class Form1
     End Sub
 
     Private Sub AboutToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AboutToolStripMenuItem.Click
-        ABOUT.ShowDialog()
+        ABOUT.ShowDialog(Me)
     End Sub
 
     Private Sub SetImageToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
