@@ -24,10 +24,17 @@ Public Class Form1
 
     Private Sub ChooseImageToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ChooseImageToolStripMenuItem.Click
         If OpenFileDialog1.ShowDialog() = DialogResult.OK Then
-            ' Image.FromFile keeps the file locked while the image is in use. A file that is not a
-            ' readable image throws OutOfMemoryException. False means any colour management
+            ' Image.FromFile keeps the file locked while the image is in use, so the picture it
+            ' replaces is disposed. A file that is not a readable image throws OutOfMemoryException,
+            ' is reported and leaves the current picture. False means any colour management
             ' embedded in the file is not applied.
-            Me.BackgroundImage = Image.FromFile(OpenFileDialog1.FileName, False)
+            Try
+                Dim Picture As Image = Image.FromFile(OpenFileDialog1.FileName, False)
+                If Me.BackgroundImage IsNot Nothing Then Me.BackgroundImage.Dispose()
+                Me.BackgroundImage = Picture
+            Catch ex As OutOfMemoryException
+                MessageBox.Show(Me, "This file cannot be shown as a picture:" & vbCrLf & OpenFileDialog1.FileName, "Choose Image", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            End Try
         End If
 
 
@@ -58,6 +65,7 @@ Public Class Form1
     End Sub
 
     Private Sub ClearToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ClearToolStripMenuItem.Click
+        If Me.BackgroundImage IsNot Nothing Then Me.BackgroundImage.Dispose()
         Me.BackgroundImage = Nothing
     End Sub
 

@@ -1,26 +1,33 @@
 Public Class Form1Tests
 
-    ' Clicks the button with this text on the modal dialog that the menu item opens, from a timer
-    ' that runs in the dialog's own message loop, and returns the text that the dialog showed.
+    ' Clicks the buttons with these texts, in turn, on the modal dialogs that the menu item opens,
+    ' from a timer that runs in each dialog's own message loop, and returns the text that the last
+    ' dialog showed.
     ' Mono's file dialog hangs when Open is clicked before it has listed its folder: hence a second.
-    Private Shared Function ClickWithAnswer(item As ToolStripMenuItem, buttonText As String) As String
+    Private Shared Function ClickWithAnswer(item As ToolStripMenuItem, ParamArray buttonTexts As String()) As String
         Dim shown As String = Nothing
+        Dim answered = 0
         Dim timer As New Timer With {.Interval = 1000}
         AddHandler timer.Tick,
             Sub()
                 For Each dialog As Form In Application.OpenForms.Cast(Of Form).ToArray()
-                    Dim button = FindButton(dialog, buttonText)
+                    Dim button = FindButton(dialog, buttonTexts(answered))
                     If button IsNot Nothing Then
-                        timer.Stop()
+                        answered += 1
+                        If answered = buttonTexts.Length Then timer.Stop()
                         shown = String.Join(" ", dialog.Controls.Cast(Of Control).Select(Function(c) c.Text))
                         button.PerformClick()
+                        Exit Sub
                     End If
                 Next
             End Sub
         timer.Start()
-        item.PerformClick()
-        timer.Dispose()
-        Assert.NotNull(shown)
+        Try
+            item.PerformClick()
+        Finally
+            timer.Dispose()
+        End Try
+        Assert.Equal(buttonTexts.Length, answered)
         Return shown
     End Function
 
@@ -84,7 +91,7 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
-    Public Sub ChooseImageTakesTheChosenPictureAndCancelKeepsIt()
+    Public Sub ChooseImageTakesTheChosenPictureAndCancelOrAFileThatIsNoPictureKeepsIt()
         Dim path = IO.Path.Combine(IO.Path.GetTempPath(), "backdrop-test.png")
         Using picture As New Bitmap(30, 20)
             picture.Save(path)
@@ -95,6 +102,10 @@ Public Class Form1Tests
             Assert.Equal(New Size(30, 20), form.BackgroundImage.Size)
             Dim chosen = form.BackgroundImage
             ClickWithAnswer(form.ChooseImageToolStripMenuItem, "Cancel")
+            Assert.Same(chosen, form.BackgroundImage)
+            form.OpenFileDialog1.FileName = IO.Path.ChangeExtension(path, ".broken.png")
+            IO.File.WriteAllText(form.OpenFileDialog1.FileName, "not a picture")
+            ClickWithAnswer(form.ChooseImageToolStripMenuItem, "Open", "OK")
             Assert.Same(chosen, form.BackgroundImage)
         End Using
     End Sub
